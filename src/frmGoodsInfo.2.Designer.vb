@@ -1,0 +1,4 @@
+Partial Class frmGoodsInfo
+    Inherits System.Windows.Forms.Form
+
+End Class
