@@ -184,7 +184,7 @@ Public Class Util
         sendString = "sdp-sai-asin=" + ASIN + "&sdp-sai-condition-type=" + ConditionType + "&entry-point=&sdp-sai-condition-comments=&x=45&y=12"
         Dim authorizationString As String
         Dim PostURL As String
-        PostURL = "http://s1.amazon.co.jp/exec/varzea/sdp/sai-price/250-4398185-9078609"
+        PostURL = My.Settings.SellerSiteUrl + "/exec/varzea/sdp/sai-price/250-4398185-9078609"
 
         'WebRequestの作成
 
@@ -280,7 +280,7 @@ Public Class Util
 
             'Cookie取得URL
             Dim strURL As String
-            strURL = "http://s1.amazon.co.jp/exec/varzea/subst/your-account/manage-your-seller-account.html"
+            strURL = My.Settings.SellerSiteUrl + "/exec/varzea/subst/your-account/manage-your-seller-account.html"
 
             Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding("shift_jis")
 
@@ -513,9 +513,10 @@ Public Class Util
         Dim Res As Amazon.ECS.Model.SellerLookupResponse = ECS.SellerLookup(Req)
 
         If Res.Sellers.Count > 0 Then
+            Return Res.Sellers(0).Seller(0).Nickname
         End If
 
-        Return Res.Sellers(0).Seller(0).Nickname
+        Return "セラー番号が見つかりません。"
     End Function
 
     'アマゾンファイルアップロードプロ　vendornetへアップロード
@@ -528,7 +529,7 @@ Public Class Util
             Dim strPostURL As String
             Dim webreq As WebRequest
 
-            strPostURL = "https://vendornet.amazon.co.jp/exec/panama/seller-admin/catalog-upload/modify-only"
+            strPostURL = My.Settings.UploadSiteUrl + "/exec/panama/seller-admin/catalog-upload/modify-only"
             'WebRequestの作成
             webreq = WebRequest.Create(strPostURL)
 
@@ -647,7 +648,7 @@ Public Class Util
                 oChildNode = root.ChildNodes(0).ChildNodes(0)
 
                 Dim oType As System.Type
-                oType = System.Type.GetType("AmtsPro.InfoX")
+                oType = System.Type.GetType("SyuppinKun.InfoX")
                 Dim aFieldInfo As System.Reflection.FieldInfo()
                 aFieldInfo = oType.GetFields()
                 Dim iType As Integer
@@ -730,13 +731,13 @@ Public Class Util
 
             ' Case 1　新規 ＆　更新
             Case 1
-                PostURL = "https://vendornet.amazon.co.jp/exec/panama/seller-admin/catalog-upload/add-modify-delete"
+                PostURL = My.Settings.UploadSiteUrl + "/exec/panama/seller-admin/catalog-upload/add-modify-delete"
                 '    Case 2 更新
             Case 2
-                PostURL = "https://vendornet.amazon.co.jp/exec/panama/seller-admin/catalog-upload/modify-only"
+                PostURL = My.Settings.UploadSiteUrl + "/exec/panama/seller-admin/catalog-upload/modify-only"
 
             Case 3
-                PostURL = "https://vendornet.amazon.co.jp/exec/panama/seller-admin/catalog-upload/purge-replace"
+                PostURL = My.Settings.UploadSiteUrl + "/exec/panama/seller-admin/catalog-upload/purge-replace"
         End Select
 
 

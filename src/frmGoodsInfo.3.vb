@@ -54,9 +54,9 @@ Partial Public Class frmGoodsInfo
     Private Sub cmbTimeOut_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTimeOut.SelectedIndexChanged
         ' Load, change and save keeps the other saved fields. This runs on every index change,
         ' including ones set from code.
-        Dim info As InfoX = LoadInfo()
+        Dim info As InfoX = Util.LoadInfo()
         info.Timeout = CStr(cmbTimeOut.SelectedItem)
-        SaveInfo(info)
+        Util.SaveInfo(info)
     End Sub
 #End Region
     Private Sub btnEnvironment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnvironment.Click

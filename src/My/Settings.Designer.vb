@@ -43,6 +43,30 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        '''<summary>
+        '''  The seller site's base address (session cookies, reserve-order prices).
+        '''</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://s1.amazon.co.jp")>  _
+        Public ReadOnly Property SellerSiteUrl() As String
+            Get
+                Return CType(Me("SellerSiteUrl"),String)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  The upload site's base address (login check, inventory file upload).
+        '''</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://vendornet.amazon.co.jp")>  _
+        Public ReadOnly Property UploadSiteUrl() As String
+            Get
+                Return CType(Me("UploadSiteUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
