@@ -149,7 +149,7 @@ Partial Public Class frmGoodsInfo
             ' Splits on a full-width space. 0 is treated like 11. Any other code leaves the combo
             ' text unchanged.
             Dim MyArray() As String = MyString.Split("　")
-            Select Case CInt(MyArray(0))
+            Select Case CInt(StrConv(MyArray(0), VbStrConv.Narrow))
                 Case 0, 11
                     Me.cmbOverSeaDeliv.Text = "１１　国内発送のみ配送可"
                 Case 12

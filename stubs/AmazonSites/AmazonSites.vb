@@ -161,7 +161,7 @@ Public Class AmazonSites
         End If
 
         For row As Integer = 1 To lines.Count - 1
-            File.AppendAllText(AcceptedFile, sellerId & vbTab & lines(row) & vbLf, Encoding.UTF8)
+            File.AppendAllText(AcceptedFile, sellerId & vbTab & lines(row) & vbLf, New UTF8Encoding(False))
             Console.WriteLine("accepted: " & sellerId & " " & lines(row).Replace(vbTab, " | "))
         Next
         Return "SUCCESS: " & (lines.Count - 1) & " listings"
