@@ -146,8 +146,8 @@ Partial Public Class frmGoodsInfo
 
         If InfoSh.OverSea IsNot Nothing Then
             Dim MyString As String = InfoSh.OverSea.ToString
-            ' Splits on a full-width space. 0 is treated like 11. Any other code leaves the combo
-            ' text unchanged.
+            ' Splits on a full-width space; the full-width digits are narrowed before CInt. 0 is
+            ' treated like 11. Any other code leaves the combo text unchanged.
             Dim MyArray() As String = MyString.Split("　")
             Select Case CInt(StrConv(MyArray(0), VbStrConv.Narrow))
                 Case 0, 11
