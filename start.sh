@@ -13,11 +13,11 @@ cp -r src/bin/Debug/net48/. run/
 # The build's config, pointed at the stand-in server, with the dllmap for USER32.DLL's
 # SetForegroundWindow (no such library here).
 sed -e "s#http://s1.amazon.co.jp#http://127.0.0.1:$PORT#; s#https://vendornet.amazon.co.jp#http://127.0.0.1:$PORT#" \
-    -e "s#</configuration>#  <appSettings><add key=\"AmazonECS.ImageHost\" value=\"http://127.0.0.1:$PORT\" /></appSettings>\n  <dllmap dll=\"USER32.DLL\"><dllentry dll=\"libc.so.6\" name=\"SetForegroundWindow\" target=\"abs\" /></dllmap>\n</configuration>#" \
+    -e "s#</configuration>#  <dllmap dll=\"USER32.DLL\"><dllentry dll=\"libc.so.6\" name=\"SetForegroundWindow\" target=\"abs\" /></dllmap>\n</configuration>#" \
     src/bin/Debug/net48/SyuppinKun.exe.config > run/SyuppinKun.exe.config
 mkdir -p "run/http:/www.vendor-site.example"
 cp stubs/browser "run/http:/www.vendor-site.example/download_spk.htm"
 mono stubs/AmazonSites/bin/Debug/net48/AmazonSites.exe "$PORT" > run/amazon-sites.log 2>&1 &
 trap "kill $! 2>/dev/null" EXIT
 cd run
-LANG=ja_JP.SJIS MONO_IOMAP=all mono SyuppinKun.exe
+AMAZON_ECS_IMAGE_HOST=http://127.0.0.1:$PORT LANG=ja_JP.SJIS MONO_IOMAP=all mono SyuppinKun.exe

@@ -5,13 +5,13 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Test helpers: a fresh working folder per test with the browser stand-in, the seller and upload
-''' site stand-in (started once, on the address in App.config, with the program's two site
-''' settings pointed at it), controls by name, and key presses.
+''' site stand-in (started once on ServerUrl, with the program's two site settings and the
+''' cover image host pointed at it), controls by name, and key presses.
 ''' </summary>
 Public Module Harness
 
     Private server As Net.HttpListener
-    Public ReadOnly ServerUrl As String = ConfigurationManager.AppSettings("AmazonECS.ImageHost")
+    Public Const ServerUrl As String = "http://127.0.0.1:18931"
     Public Const StartPage As String = "http://www.vendor-site.example/download_spk.htm"
 
     ''' <summary>Settings of the catalog seller 古本の森, with the default condition 3 and shipping 11.</summary>
@@ -30,6 +30,7 @@ Public Module Harness
     Public Function NewWorkFolder(Optional ByVal info As InfoX = Nothing) As String
         If server Is Nothing Then
             server = AmazonSites.Start(New Uri(ServerUrl).Port)
+            Environment.SetEnvironmentVariable("AMAZON_ECS_IMAGE_HOST", ServerUrl)
             ' Mono reads application settings from the test host's config, not from App.config.
             Dim settings As ApplicationSettingsBase = CType(GetType(frmGoodsInfo).Assembly.GetType("SyuppinKun.My.MySettings").GetProperty("Default").GetValue(Nothing), ApplicationSettingsBase)
             settings("SellerSiteUrl") = ServerUrl

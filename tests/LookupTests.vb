@@ -75,7 +75,7 @@ Public Class LookupTests
         NewWorkFolder(SellerInfo())
         Using form As frmGoodsInfo = OpenMain()
             Search(form, "1111111111")
-            Assert.True(WaitFor(Function() form.FrmError IsNot Nothing AndAlso form.FrmError.Visible))
+            Assert.True(WaitFor(Function() form.FrmError IsNot Nothing AndAlso form.FrmError.Visible AndAlso form.FrmError.IsHandleCreated))
             Dim errorWindow As frmError = form.FrmError
             Assert.Equal("商品がみつかりません。Amazonで確認してください。", TextOf(errorWindow, "lblMessage"))
             errorWindow.Invoke(New MethodInvoker(Sub() Ctl(Of Button)(errorWindow, "btnOK").PerformClick()))

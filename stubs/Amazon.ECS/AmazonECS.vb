@@ -1,7 +1,6 @@
 ' Stand-in for Amazon's product API client library (namespace Amazon.ECS). It answers ItemLookup,
 ' ItemSearch and SellerLookup from the catalog (catalog.xml beside this assembly) instead of
-' calling Amazon. Cover image addresses are built from the appSettings key AmazonECS.ImageHost.
-Imports System.Configuration
+' calling Amazon. Cover image addresses are built from the environment variable AMAZON_ECS_IMAGE_HOST.
 Imports System.IO
 Imports System.Xml
 Imports Amazon.ECS.Model
@@ -124,7 +123,7 @@ Namespace Amazon.ECS.Query
             If node.HasAttribute("TotalReviews") Then
                 item.CustomerReviews = New CustomerReviews() With {.TotalReviews = CInt(node.GetAttribute("TotalReviews")), .AverageRating = node.GetAttribute("AverageRating")}
             End If
-            Dim host As String = ConfigurationManager.AppSettings("AmazonECS.ImageHost")
+            Dim host As String = Environment.GetEnvironmentVariable("AMAZON_ECS_IMAGE_HOST")
             If node.HasAttribute("Image") AndAlso host <> "" Then
                 item.MediumImage = New Image() With {.URL = host.TrimEnd("/"c) & "/images/" & node.GetAttribute("Image")}
             End If
