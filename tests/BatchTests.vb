@@ -120,7 +120,9 @@ Public Class BatchTests
 
     <Fact>
     Public Sub UploadSendsTheBatchAndClosesTheWindow()
-        NewWorkFolder(SellerInfo())
+        Dim info As InfoX = SellerInfo()
+        info.OverSea = Nothing
+        NewWorkFolder(info)
         Dim before As Integer = AcceptedCount()
         Dim form As frmGoodsInfo = OpenMain()
         Search(form, "4101010013")
@@ -133,14 +135,14 @@ Public Class BatchTests
         End Using
         Assert.False(form.Visible)
         Assert.Equal(before + 2, AcceptedCount())
-        Assert.Contains(vbTab & "B000DV0002" & vbTab & "1" & vbTab & today & "-002" & vbTab & "3" & vbTab & "1979" & vbTab, File.ReadAllText(AmazonSites.AcceptedFile))
+        Assert.Contains(vbTab & "B000DV0002" & vbTab & "1" & vbTab & today & "-002" & vbTab & "3" & vbTab & "1979" & vbTab & vbTab & "1" & vbTab & vbTab & "0" & vbLf, File.ReadAllText(AmazonSites.AcceptedFile))
         form.Dispose()
     End Sub
 
     <Fact>
     Public Sub EmptyOrRefusedUploadKeepsTheWindowAndTheBatch()
         Dim info As InfoX = SellerInfo()
-        info.OverSea = Nothing
+        info.Password = "wrong-pass"
         NewWorkFolder(info)
         Using form As frmGoodsInfo = OpenMain()
             Using seen As New Dialogs()
@@ -153,6 +155,7 @@ Public Class BatchTests
                 Click(form, "btnBatchExhibit")
                 Assert.Equal(2, seen.Seen.Count)
                 Assert.Contains("アップロードにてエラーが発生しました。", seen.Seen(1))
+                Assert.Contains("(401)", seen.Seen(1))
             End Using
             Assert.True(form.Visible)
             Assert.Equal("処理件数：2/1", TextOf(form, "lblProcCont"))

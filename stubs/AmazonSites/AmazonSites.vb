@@ -37,7 +37,12 @@ Public Class AmazonSites
                                              Handle(context)
                                          Catch ex As Exception
                                              Console.WriteLine("error: " & ex.Message)
-                                             context.Response.StatusCode = 500
+                                             ' Answers 500 while it still can: once the answer is under
+                                             ' way (a client that went away mid-answer) it cannot be set.
+                                             Try
+                                                 context.Response.StatusCode = 500
+                                             Catch
+                                             End Try
                                          End Try
                                          context.Response.Close()
                                      End While
