@@ -12,7 +12,7 @@ mkdir -p run
 cp -r src/bin/Debug/net48/. run/
 # The build's config, pointed at the stand-in server, with the dllmap for USER32.DLL's
 # SetForegroundWindow (no such library here).
-sed -e "s#http://s1.amazon.co.jp#http://127.0.0.1:$PORT#; s#https://vendornet.amazon.co.jp#http://127.0.0.1:$PORT#" \
+sed -e "s#https://s1.amazon.co.jp#http://127.0.0.1:$PORT#; s#https://vendornet.amazon.co.jp#http://127.0.0.1:$PORT#" \
     -e "s#</configuration>#  <dllmap dll=\"USER32.DLL\"><dllentry dll=\"libc.so.6\" name=\"SetForegroundWindow\" target=\"abs\" /></dllmap>\n</configuration>#" \
     src/bin/Debug/net48/SyuppinKun.exe.config > run/SyuppinKun.exe.config
 mkdir -p "run/http:/www.vendor-site.example"

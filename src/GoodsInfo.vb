@@ -89,7 +89,7 @@ Public Class GoodsInfo
         Dim Item As Amazon.ECS.Model.Item
 
 
-        If response.Items.Count > 0 Then
+        If response.Items.Count > 0 AndAlso response.Items(0).Item.Count > 0 Then
             Item = response.Items(0).Item(0)
             ASIN = Item.ASIN()
         Else
@@ -145,7 +145,7 @@ Public Class GoodsInfo
 
                 response2 = service.ItemLookup(request2)
 
-                If response2.Items.Count > 0 Then
+                If response2.Items.Count > 0 AndAlso response2.Items(0).Item.Count > 0 Then
                     objItem = response2.Items(0).Item(0)
                     bolResult = True
                     ' Exit For leaves i at the successful attempt, and the reordering below reads
@@ -230,7 +230,7 @@ Public Class GoodsInfo
         Dim objItem As Amazon.ECS.Model.Item
 
         ' Only the first returned item is used.
-        If response.Items.Count > 0 Then
+        If response.Items.Count > 0 AndAlso response.Items(0).Item.Count > 0 Then
             objItem = response.Items(0).Item(0)
         Else
             Throw New ApplicationException("商品が見つかりません。")

@@ -226,6 +226,9 @@ Public Class Util
         '受信して表示
         streamreader = New StreamReader(stream, System.Text.Encoding.UTF8)
         Dim s As String = streamreader.ReadToEnd()
+        '閉じる
+        streamreader.Close()
+        webres.Close()
         '価格は何情報?
         If InStr(1, s, "予約注文の平均購入希望価格", CompareMethod.Text) > 0 Then
 
@@ -311,6 +314,7 @@ Public Class Util
                     End If
                 End If
             Next
+            res.Close()
         Catch ex As System.Exception
             GetCookieString = Nothing
         End Try
@@ -512,7 +516,7 @@ Public Class Util
 
         Dim Res As Amazon.ECS.Model.SellerLookupResponse = ECS.SellerLookup(Req)
 
-        If Res.Sellers.Count > 0 Then
+        If Res.Sellers.Count > 0 AndAlso Res.Sellers(0).Seller.Count > 0 Then
             Return Res.Sellers(0).Seller(0).Nickname
         End If
 

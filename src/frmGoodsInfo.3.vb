@@ -65,6 +65,7 @@ Partial Public Class frmGoodsInfo
             Dim frm As New frmInfo
             frm.setGoodsInfo(Me)
             frm.ShowDialog()
+            frm.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Critical, "確認メッセージ")

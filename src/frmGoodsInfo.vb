@@ -168,8 +168,9 @@ Partial Public Class frmGoodsInfo
             Call DispGoodsOutLine(objGoodsOutLine)
             Call DispGoodsExhibit(objGoodsOtherSeller)
 
-            ' A SKU already typed in the box is kept; otherwise the next number is generated.
-            setCtrl(GetSKUNo(), txtSKU)
+            ' A SKU already typed in the box is kept; otherwise the next number is generated. GetSKUNo
+            ' reads the box, so it runs on the UI thread.
+            setCtrl(Me.Invoke(New Func(Of String)(AddressOf GetSKUNo)), txtSKU)
 
             strReservePrice = Util.GetReservePrice(objGoodsOutLine.ASIN, cmbConditionItem.Split(" ")(0))
 
@@ -275,7 +276,7 @@ Partial Public Class frmGoodsInfo
             End If
 
         Else
-            Dim r1 As New Regex("[0-9][0-9][0-1][1-9][0-3][0-9]")
+            Dim r1 As New Regex("[0-9][0-9](0[1-9]|1[0-2])[0-3][0-9]")
 
             ' The day's counter restarts when no previous SKU exists or when its last six
             ' characters differ from today's date in yMMdd form.
@@ -574,11 +575,16 @@ Partial Public Class frmGoodsInfo
                 ' display.
                 Try
                     str = web.OpenRead(objGoodsOutLine.ImageURL)
-                    img = New Bitmap(str)
+                    ' The bitmap keeps reading its stream, so it gets a copy in memory.
+                    Dim data As New System.IO.MemoryStream
+                    str.CopyTo(data)
+                    img = New Bitmap(data)
                     setCtrl(img, picBook) '商品の画像 
-                    str.Close()
                 Catch E1
                     ' 何もしない
+                Finally
+                    If str IsNot Nothing Then str.Close()
+                    web.Dispose()
                 End Try
             End If
             setCtrl(.ASIN, txtASIN) 'ASIN 

@@ -59,6 +59,18 @@ Public Class BatchTests
     End Sub
 
     <Fact>
+    Public Sub ANewDayRestartsTheSkuCounter()
+        Dim info As InfoX = SellerInfo()
+        info.SKUpre = "20251015"
+        info.SKUpost = "041"
+        NewWorkFolder(info)
+        Using form As frmGoodsInfo = OpenMain()
+            Search(form, "4101010013")
+            Assert.Equal(today & "-001", TextOf(form, "txtSKU"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NoHyphenSkusCountOnFromTheStoredOne()
         Dim info As InfoX = SellerInfo()
         info.isNotHyphen = True

@@ -84,6 +84,14 @@ Public Class LookupTests
         End Using
     End Sub
 
+    <Theory>
+    <InlineData("nomatchword", 3)>
+    <InlineData("B0NOTHING1", 1)>
+    Public Sub KeywordOrAsinThatMatchesNothingIsNotFound(ByVal code As String, ByVal idType As Integer)
+        Dim thrown As ApplicationException = Assert.Throws(Of ApplicationException)(Function() New GoodsInfo(code, 3, idType))
+        Assert.Equal("商品が見つかりません。", thrown.Message)
+    End Sub
+
     <Fact>
     Public Sub EmptyBoxAsksForTheCode()
         NewWorkFolder(SellerInfo())

@@ -49,7 +49,7 @@ Namespace My
         '''</summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://s1.amazon.co.jp")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://s1.amazon.co.jp")>  _
         Public ReadOnly Property SellerSiteUrl() As String
             Get
                 Return CType(Me("SellerSiteUrl"),String)

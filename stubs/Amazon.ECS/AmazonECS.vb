@@ -1,6 +1,7 @@
 ' Stand-in for Amazon's product API client library (namespace Amazon.ECS). It answers ItemLookup,
 ' ItemSearch and SellerLookup from the catalog (catalog.xml beside this assembly) instead of
 ' calling Amazon. Cover image addresses are built from the environment variable AMAZON_ECS_IMAGE_HOST.
+' As the real service does, each answer holds one items (or sellers) group, empty when nothing matches.
 Imports System.IO
 Imports System.Xml
 Imports Amazon.ECS.Model
@@ -40,7 +41,7 @@ Namespace Amazon.ECS.Query
             For Each node As XmlElement In LoadCatalog().SelectNodes("/catalog/item")
                 If request.ItemId.Contains(node.GetAttribute("ASIN")) Then found.Item.Add(ToItem(node))
             Next
-            If found.Item.Count > 0 Then response.Items.Add(found)
+            response.Items.Add(found)
             Return response
         End Function
 
@@ -73,7 +74,7 @@ Namespace Amazon.ECS.Query
                     index.ASIN.Add(item.ASIN)
                 End If
             Next
-            If found.Item.Count > 0 Then response.Items.Add(found)
+            response.Items.Add(found)
             Return response
         End Function
 
@@ -83,7 +84,7 @@ Namespace Amazon.ECS.Query
             For Each node As XmlElement In LoadCatalog().SelectNodes("/catalog/seller")
                 If request.SellerId.Contains(node.GetAttribute("id")) Then found.Seller.Add(ToSeller(node))
             Next
-            If found.Seller.Count > 0 Then response.Sellers.Add(found)
+            response.Sellers.Add(found)
             Return response
         End Function
 
