@@ -1,5 +1,6 @@
 Partial Class frmGoodsInfo
     Inherits System.Windows.Forms.Form
+#Region "Windows フォーム デザイナで生成されたコード "
 
     'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
     'Windows フォーム デザイナを使用して変更できます。  
@@ -1528,4 +1529,5 @@ Partial Class frmGoodsInfo
         Me.ResumeLayout(False)
 
     End Sub
+#End Region
 End Class

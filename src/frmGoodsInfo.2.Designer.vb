@@ -1,4 +1,0 @@
-Partial Class frmGoodsInfo
-    Inherits System.Windows.Forms.Form
-
-End Class

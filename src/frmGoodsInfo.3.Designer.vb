@@ -1,7 +1,0 @@
-Partial Class frmGoodsInfo
-    Inherits System.Windows.Forms.Form
-#Region "Windows フォーム デザイナで生成されたコード "
-
-
-#End Region
-End Class
