@@ -105,7 +105,7 @@ Partial Class frmGoodsInfo
     Friend WithEvents lblISBN As System.Windows.Forms.Label
     Friend WithEvents lblReserve As System.Windows.Forms.Label
     Friend WithEvents txtReserve As System.Windows.Forms.TextBox
-    Friend WithEvents btnYAuction As System.Windows.Forms.GroupBox
+    Friend WithEvents grpGoodsRegist As System.Windows.Forms.GroupBox
     Friend WithEvents btnPrev As System.Windows.Forms.Button
     Friend WithEvents btnNext As System.Windows.Forms.Button
     Friend WithEvents btnCls As System.Windows.Forms.Button

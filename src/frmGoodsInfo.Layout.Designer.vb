@@ -66,7 +66,7 @@ Partial Class frmGoodsInfo
         Me.lblLowestUsedPrice = New System.Windows.Forms.Label
         Me.txtTotalUsed = New System.Windows.Forms.Label
         Me.lblTotalUsed = New System.Windows.Forms.Label
-        Me.btnYAuction = New System.Windows.Forms.GroupBox
+        Me.grpGoodsRegist = New System.Windows.Forms.GroupBox
         Me.lblOverSeaDeliv = New System.Windows.Forms.Label
         Me.cmbOverSeaDeliv = New System.Windows.Forms.ComboBox
         Me.btnCommentCls = New System.Windows.Forms.Button
@@ -120,7 +120,7 @@ Partial Class frmGoodsInfo
         Me.grpGoodsOutline.SuspendLayout()
         CType(Me.picBook, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.grpGoodsExhibit.SuspendLayout()
-        Me.btnYAuction.SuspendLayout()
+        Me.grpGoodsRegist.SuspendLayout()
         Me.SuspendLayout()
         '
         'grpGoodsOutline
@@ -834,54 +834,54 @@ Partial Class frmGoodsInfo
         Me.lblTotalUsed.Text = "総出品数"
         Me.lblTotalUsed.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'btnYAuction
+        'grpGoodsRegist
         '
-        Me.btnYAuction.Controls.Add(Me.lblOverSeaDeliv)
-        Me.btnYAuction.Controls.Add(Me.cmbOverSeaDeliv)
-        Me.btnYAuction.Controls.Add(Me.btnCommentCls)
-        Me.btnYAuction.Controls.Add(Me.txtReserve)
-        Me.btnYAuction.Controls.Add(Me.lblReserve)
-        Me.btnYAuction.Controls.Add(Me.lblSKU)
-        Me.btnYAuction.Controls.Add(Me.txtPrice)
-        Me.btnYAuction.Controls.Add(Me.txtHelp10)
-        Me.btnYAuction.Controls.Add(Me.txtHelp9)
-        Me.btnYAuction.Controls.Add(Me.txtHelp8)
-        Me.btnYAuction.Controls.Add(Me.txtHelp7)
-        Me.btnYAuction.Controls.Add(Me.txtHelp5)
-        Me.btnYAuction.Controls.Add(Me.txtHelp4)
-        Me.btnYAuction.Controls.Add(Me.txtHelp3)
-        Me.btnYAuction.Controls.Add(Me.txtHelp2)
-        Me.btnYAuction.Controls.Add(Me.txtHelp6)
-        Me.btnYAuction.Controls.Add(Me.txtHelp1)
-        Me.btnYAuction.Controls.Add(Me.txtComment)
-        Me.btnYAuction.Controls.Add(Me.txtISBN)
-        Me.btnYAuction.Controls.Add(Me.txtSKU)
-        Me.btnYAuction.Controls.Add(Me.lblPrice)
-        Me.btnYAuction.Controls.Add(Me.btnHelp10)
-        Me.btnYAuction.Controls.Add(Me.btnHelp9)
-        Me.btnYAuction.Controls.Add(Me.btnHelp8)
-        Me.btnYAuction.Controls.Add(Me.btnHelp7)
-        Me.btnYAuction.Controls.Add(Me.btnHelp5)
-        Me.btnYAuction.Controls.Add(Me.btnHelp4)
-        Me.btnYAuction.Controls.Add(Me.btnHelp3)
-        Me.btnYAuction.Controls.Add(Me.btnHelp2)
-        Me.btnYAuction.Controls.Add(Me.btnHelp6)
-        Me.btnYAuction.Controls.Add(Me.btnHelp1)
-        Me.btnYAuction.Controls.Add(Me.lblCommentHelp)
-        Me.btnYAuction.Controls.Add(Me.lblComment)
-        Me.btnYAuction.Controls.Add(Me.cmbCondition)
-        Me.btnYAuction.Controls.Add(Me.lblCondition)
-        Me.btnYAuction.Controls.Add(Me.lblQuantity)
-        Me.btnYAuction.Controls.Add(Me.btnSearch)
-        Me.btnYAuction.Controls.Add(Me.lblISBN)
-        Me.btnYAuction.Controls.Add(Me.txtQuantity)
-        Me.btnYAuction.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.btnYAuction.Location = New System.Drawing.Point(8, 336)
-        Me.btnYAuction.Name = "btnYAuction"
-        Me.btnYAuction.Size = New System.Drawing.Size(824, 240)
-        Me.btnYAuction.TabIndex = 27
-        Me.btnYAuction.TabStop = False
-        Me.btnYAuction.Text = "  [詳細登録]  "
+        Me.grpGoodsRegist.Controls.Add(Me.lblOverSeaDeliv)
+        Me.grpGoodsRegist.Controls.Add(Me.cmbOverSeaDeliv)
+        Me.grpGoodsRegist.Controls.Add(Me.btnCommentCls)
+        Me.grpGoodsRegist.Controls.Add(Me.txtReserve)
+        Me.grpGoodsRegist.Controls.Add(Me.lblReserve)
+        Me.grpGoodsRegist.Controls.Add(Me.lblSKU)
+        Me.grpGoodsRegist.Controls.Add(Me.txtPrice)
+        Me.grpGoodsRegist.Controls.Add(Me.txtHelp10)
+        Me.grpGoodsRegist.Controls.Add(Me.txtHelp9)
+        Me.grpGoodsRegist.Controls.Add(Me.txtHelp8)
+        Me.grpGoodsRegist.Controls.Add(Me.txtHelp7)
+        Me.grpGoodsRegist.Controls.Add(Me.txtHelp5)
+        Me.grpGoodsRegist.Controls.Add(Me.txtHelp4)
+        Me.grpGoodsRegist.Controls.Add(Me.txtHelp3)
+        Me.grpGoodsRegist.Controls.Add(Me.txtHelp2)
+        Me.grpGoodsRegist.Controls.Add(Me.txtHelp6)
+        Me.grpGoodsRegist.Controls.Add(Me.txtHelp1)
+        Me.grpGoodsRegist.Controls.Add(Me.txtComment)
+        Me.grpGoodsRegist.Controls.Add(Me.txtISBN)
+        Me.grpGoodsRegist.Controls.Add(Me.txtSKU)
+        Me.grpGoodsRegist.Controls.Add(Me.lblPrice)
+        Me.grpGoodsRegist.Controls.Add(Me.btnHelp10)
+        Me.grpGoodsRegist.Controls.Add(Me.btnHelp9)
+        Me.grpGoodsRegist.Controls.Add(Me.btnHelp8)
+        Me.grpGoodsRegist.Controls.Add(Me.btnHelp7)
+        Me.grpGoodsRegist.Controls.Add(Me.btnHelp5)
+        Me.grpGoodsRegist.Controls.Add(Me.btnHelp4)
+        Me.grpGoodsRegist.Controls.Add(Me.btnHelp3)
+        Me.grpGoodsRegist.Controls.Add(Me.btnHelp2)
+        Me.grpGoodsRegist.Controls.Add(Me.btnHelp6)
+        Me.grpGoodsRegist.Controls.Add(Me.btnHelp1)
+        Me.grpGoodsRegist.Controls.Add(Me.lblCommentHelp)
+        Me.grpGoodsRegist.Controls.Add(Me.lblComment)
+        Me.grpGoodsRegist.Controls.Add(Me.cmbCondition)
+        Me.grpGoodsRegist.Controls.Add(Me.lblCondition)
+        Me.grpGoodsRegist.Controls.Add(Me.lblQuantity)
+        Me.grpGoodsRegist.Controls.Add(Me.btnSearch)
+        Me.grpGoodsRegist.Controls.Add(Me.lblISBN)
+        Me.grpGoodsRegist.Controls.Add(Me.txtQuantity)
+        Me.grpGoodsRegist.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.grpGoodsRegist.Location = New System.Drawing.Point(8, 336)
+        Me.grpGoodsRegist.Name = "grpGoodsRegist"
+        Me.grpGoodsRegist.Size = New System.Drawing.Size(824, 240)
+        Me.grpGoodsRegist.TabIndex = 27
+        Me.grpGoodsRegist.TabStop = False
+        Me.grpGoodsRegist.Text = "  [詳細登録]  "
         '
         'lblOverSeaDeliv
         '
@@ -1510,7 +1510,7 @@ Partial Class frmGoodsInfo
         Me.Controls.Add(Me.btnCls)
         Me.Controls.Add(Me.btnNext)
         Me.Controls.Add(Me.btnPrev)
-        Me.Controls.Add(Me.btnYAuction)
+        Me.Controls.Add(Me.grpGoodsRegist)
         Me.Controls.Add(Me.grpGoodsExhibit)
         Me.Controls.Add(Me.grpGoodsOutline)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
@@ -1524,8 +1524,8 @@ Partial Class frmGoodsInfo
         CType(Me.picBook, System.ComponentModel.ISupportInitialize).EndInit()
         Me.grpGoodsExhibit.ResumeLayout(False)
         Me.grpGoodsExhibit.PerformLayout()
-        Me.btnYAuction.ResumeLayout(False)
-        Me.btnYAuction.PerformLayout()
+        Me.grpGoodsRegist.ResumeLayout(False)
+        Me.grpGoodsRegist.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
