@@ -692,7 +692,7 @@ Public Class GoodsRegist
     Dim intExhibitQuantity As Integer
     Dim datExhibitDate As Date
     Dim intProcuctIdType As Integer
-    Dim bolChgPrice As Boolean
+    Dim bolNotPriceChange As Boolean
     Dim strReserve As String
     Dim datPriceUpDate As Date
 
@@ -818,10 +818,10 @@ Public Class GoodsRegist
     End Property
     Public Property NotPriceChange() As Boolean
         Get
-            Return bolChgPrice
+            Return bolNotPriceChange
         End Get
         Set(ByVal Value As Boolean)
-            bolChgPrice = Value
+            bolNotPriceChange = Value
         End Set
     End Property
     Public Property PriceUpDate() As Date
@@ -860,7 +860,7 @@ Public Class GoodsRegist
             intExhibitQuantity = 0
             datExhibitDate = .ExhibitDate
             intProcuctIdType = .ProductIdType
-            bolChgPrice = .NotPriceChange
+            bolNotPriceChange = .NotPriceChange
             PriceUpDate = .PriceUpDate
 
         End With
