@@ -234,7 +234,7 @@ Partial Public Class frmGoodsInfo
         Dim SKU As String
         Dim strPreSKU, strPostSku, strNewPostSKU As String
         Dim strHeadZero As String
-        Dim strSQLDate As String
+        Dim strSKUDate As String
         ' A SKU the user typed wins over generation.
         If txtSKU.Text.Trim <> "" Then Return txtSKU.Text.Trim
 
@@ -284,14 +284,14 @@ Partial Public Class frmGoodsInfo
                 strPreSKU.Substring(strPreSKU.Length - 6, 6) <> Format(Now, "yMMdd")) Then
 
                 ' まず、年月日の部分を設定する 
-                strSQLDate = Format(Now, "yyyyMMdd")
+                strSKUDate = Format(Now, "yyyyMMdd")
                 strNewPostSKU = "001"
 
                 ' This tells SaveSKU to store the restarted counter even though it is lower than
                 ' the stored one.
                 isChangeDateFirst = True
             Else
-                strSQLDate = strPreSKU
+                strSKUDate = strPreSKU
 
                 If strPostSku = "" Then strPostSku = "000"
                 ' For example, "041" becomes "042". After "999", Format yields "1000", which is
@@ -302,7 +302,7 @@ Partial Public Class frmGoodsInfo
                 isChangeDateFirst = False
             End If
             ' つづいて、SKUを作成する 
-            SKU = strSQLDate & "-" & strNewPostSKU
+            SKU = strSKUDate & "-" & strNewPostSKU
         End If
 
         Return SKU
@@ -407,20 +407,20 @@ Partial Public Class frmGoodsInfo
     End Function
 
     Private Function ConvISBN(ByVal strIsbnNo As String) As String
-        Dim dblSum As Integer, dblAns As Integer, strAns As String
+        Dim intSum As Integer, intAns As Integer, strAns As String
         ' ISBN-10 check digit over the first nine digits, weighted 10 down to 2. For "123456789"
         ' the sum is 210 and 210 Mod 11 is 1, so the result is 11 - 1 = 10, which is returned as
         ' "X" (giving 123456789X).
-        dblSum = CInt(Mid(strIsbnNo, 1, 1)) * 10 + CInt(Mid(strIsbnNo, 2, 1)) * 9 + CInt(Mid(strIsbnNo, 3, 1)) * 8 + CInt(Mid(strIsbnNo, 4, 1)) * 7 + CInt(Mid(strIsbnNo, 5, 1)) * 6 + CInt(Mid(strIsbnNo, 6, 1) * 5)
-        dblSum = dblSum + (CInt(Mid(strIsbnNo, 7, 1)) * 4 + CInt(Mid(strIsbnNo, 8, 1)) * 3 + CInt(Mid(strIsbnNo, 9, 1)) * 2)
+        intSum = CInt(Mid(strIsbnNo, 1, 1)) * 10 + CInt(Mid(strIsbnNo, 2, 1)) * 9 + CInt(Mid(strIsbnNo, 3, 1)) * 8 + CInt(Mid(strIsbnNo, 4, 1)) * 7 + CInt(Mid(strIsbnNo, 5, 1)) * 6 + CInt(Mid(strIsbnNo, 6, 1) * 5)
+        intSum = intSum + (CInt(Mid(strIsbnNo, 7, 1)) * 4 + CInt(Mid(strIsbnNo, 8, 1)) * 3 + CInt(Mid(strIsbnNo, 9, 1)) * 2)
         ' The result ranges from 1 to 11. A sum divisible by 11 gives 11, which becomes "0".
-        dblAns = 11 - dblSum Mod 11
-        If dblAns = 10 Then
+        intAns = 11 - intSum Mod 11
+        If intAns = 10 Then
             strAns = "X"
-        ElseIf dblAns = "11" Then
+        ElseIf intAns = 11 Then
             strAns = "0"
         Else
-            strAns = dblAns
+            strAns = intAns
         End If
         Return strAns
 
@@ -515,7 +515,6 @@ Partial Public Class frmGoodsInfo
         Dim web As System.Net.WebClient
         Dim img As Bitmap
         Dim str As System.IO.Stream
-        Dim E1 As Exception
         With objGoodsOutLine
 
             ' The title is cut to 28 characters to fit the box.
@@ -580,7 +579,7 @@ Partial Public Class frmGoodsInfo
                     str.CopyTo(data)
                     img = New Bitmap(data)
                     setCtrl(img, picBook) '商品の画像 
-                Catch E1
+                Catch E1 As Exception
                     ' 何もしない
                 Finally
                     If str IsNot Nothing Then str.Close()
