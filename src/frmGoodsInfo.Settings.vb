@@ -12,27 +12,27 @@ Partial Public Class frmGoodsInfo
 
 #Region "商品チェック"
     Private Sub cmbCondition_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbCondition.KeyDown
-        ' KeyValue 48 to 57 are the top-row digit keys '0' to '9', so both keypads select. '0'
-        ' maps to index 9, so the list must hold at least ten items, or setting the index throws.
-        If e.KeyCode = Keys.NumPad1 Or e.KeyValue = 49 Then
+        ' Both the number pad and the top-row digit keys select. '0' maps to index 9, so the list
+        ' must hold at least ten items, or setting the index throws.
+        If e.KeyCode = Keys.NumPad1 Or e.KeyCode = Keys.D1 Then
             cmbCondition.SelectedIndex = 0
-        ElseIf e.KeyCode = Keys.NumPad2 Or e.KeyValue = 50 Then
+        ElseIf e.KeyCode = Keys.NumPad2 Or e.KeyCode = Keys.D2 Then
             cmbCondition.SelectedIndex = 1
-        ElseIf e.KeyCode = Keys.NumPad3 Or e.KeyValue = 51 Then
+        ElseIf e.KeyCode = Keys.NumPad3 Or e.KeyCode = Keys.D3 Then
             cmbCondition.SelectedIndex = 2
-        ElseIf e.KeyCode = Keys.NumPad4 Or e.KeyValue = 52 Then
+        ElseIf e.KeyCode = Keys.NumPad4 Or e.KeyCode = Keys.D4 Then
             cmbCondition.SelectedIndex = 3
-        ElseIf e.KeyCode = Keys.NumPad5 Or e.KeyValue = 53 Then
+        ElseIf e.KeyCode = Keys.NumPad5 Or e.KeyCode = Keys.D5 Then
             cmbCondition.SelectedIndex = 4
-        ElseIf e.KeyCode = Keys.NumPad6 Or e.KeyValue = 54 Then
+        ElseIf e.KeyCode = Keys.NumPad6 Or e.KeyCode = Keys.D6 Then
             cmbCondition.SelectedIndex = 5
-        ElseIf e.KeyCode = Keys.NumPad7 Or e.KeyValue = 55 Then
+        ElseIf e.KeyCode = Keys.NumPad7 Or e.KeyCode = Keys.D7 Then
             cmbCondition.SelectedIndex = 6
-        ElseIf e.KeyCode = Keys.NumPad8 Or e.KeyValue = 56 Then
+        ElseIf e.KeyCode = Keys.NumPad8 Or e.KeyCode = Keys.D8 Then
             cmbCondition.SelectedIndex = 7
-        ElseIf e.KeyCode = Keys.NumPad9 Or e.KeyValue = 57 Then
+        ElseIf e.KeyCode = Keys.NumPad9 Or e.KeyCode = Keys.D9 Then
             cmbCondition.SelectedIndex = 8
-        ElseIf e.KeyCode = Keys.NumPad0 Or e.KeyValue = 48 Then
+        ElseIf e.KeyCode = Keys.NumPad0 Or e.KeyCode = Keys.D0 Then
             cmbCondition.SelectedIndex = 9
         End If
     End Sub
@@ -40,13 +40,13 @@ Partial Public Class frmGoodsInfo
 
     Private Sub cmbOverSeaDeliv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cmbOverSeaDeliv.KeyDown
         ' Only 1 to 4 are mapped. Other keys keep the combo box's default behaviour.
-        If e.KeyCode = Keys.NumPad1 Or e.KeyValue = 49 Then
+        If e.KeyCode = Keys.NumPad1 Or e.KeyCode = Keys.D1 Then
             cmbOverSeaDeliv.SelectedIndex = 0
-        ElseIf e.KeyCode = Keys.NumPad2 Or e.KeyValue = 50 Then
+        ElseIf e.KeyCode = Keys.NumPad2 Or e.KeyCode = Keys.D2 Then
             cmbOverSeaDeliv.SelectedIndex = 1
-        ElseIf e.KeyCode = Keys.NumPad3 Or e.KeyValue = 51 Then
+        ElseIf e.KeyCode = Keys.NumPad3 Or e.KeyCode = Keys.D3 Then
             cmbOverSeaDeliv.SelectedIndex = 2
-        ElseIf e.KeyCode = Keys.NumPad4 Or e.KeyValue = 52 Then
+        ElseIf e.KeyCode = Keys.NumPad4 Or e.KeyCode = Keys.D4 Then
             cmbOverSeaDeliv.SelectedIndex = 3
         End If
     End Sub
