@@ -44,8 +44,7 @@ Partial Public Class frmGoodsInfo
             ' indexes 8 and 9. Any other number selects index 3, and an empty setting selects
             ' index 2.
             If InfoSh.Condition <> "" Then
-                Dim MyString As String = InfoSh.Condition.ToString
-                Dim MyArray() As String = MyString.Split(" ")
+                Dim MyArray() As String = InfoSh.Condition.Split(" ")
                 Select Case MyArray(0)
                     Case 1
                         cmbCondition.SelectedIndex = 0
@@ -145,10 +144,9 @@ Partial Public Class frmGoodsInfo
         txtComment.Text = InfoSh.CommentRegular
 
         If InfoSh.OverSea IsNot Nothing Then
-            Dim MyString As String = InfoSh.OverSea.ToString
             ' Splits on a full-width space; the full-width digits are narrowed before CInt. 0 is
             ' treated like 11. Any other code leaves the combo text unchanged.
-            Dim MyArray() As String = MyString.Split("　")
+            Dim MyArray() As String = InfoSh.OverSea.Split("　")
             Select Case CInt(StrConv(MyArray(0), VbStrConv.Narrow))
                 Case 0, 11
                     Me.cmbOverSeaDeliv.Text = "１１　国内発送のみ配送可"
@@ -170,8 +168,7 @@ Partial Public Class frmGoodsInfo
             'ISBN
             txtISBN.Text = ""
             If InfoSh.Condition <> "" Then
-                Dim MyString As String = InfoSh.Condition.ToString
-                Dim MyArray() As String = MyString.Split(" ")
+                Dim MyArray() As String = InfoSh.Condition.Split(" ")
                 Select Case MyArray(0)
                     Case 1
                         cmbCondition.SelectedIndex = 0
@@ -270,9 +267,8 @@ Partial Public Class frmGoodsInfo
                 .Condition = CInt(CStr(cmbCondition.SelectedItem).Split(" ")(0)) '状態　必須入力(No)
                 .Coment = txtComment.Text.Replace(vbCrLf, "")        'コメント
                 .Quantity = CInt(txtQuantity.Text)                   '個数　必須入力
-                Dim wkStr As String = Me.cmbOverSeaDeliv.Text
                 '海外配送有無
-                Select Case wkStr
+                Select Case Me.cmbOverSeaDeliv.Text
 
                     Case "１１　国内発送のみ配送可"
                         .AbroadShipping = 11
@@ -533,7 +529,7 @@ Partial Public Class frmGoodsInfo
             ' Cancel keeps the form open with the pending items. OK drops them and still saves the
             ' help comments.
             If objcolGoods.Count > 0 Then
-                If (vbCancel = MsgBox("Amazonに出品していない商品があります。出品するには「キャンセル」して「一括出品」ボタンから出品してください。" & Chr(13) & Chr(10) & _
+                If (vbCancel = MsgBox("Amazonに出品していない商品があります。出品するには「キャンセル」して「一括出品」ボタンから出品してください。" & vbCrLf & _
                     "このまま終了する場合は「ＯＫ」ボタンを押してください。", _
                     MsgBoxStyle.OkCancel, "確認メッセージ")) Then
                     Exit Sub
@@ -673,8 +669,8 @@ Partial Public Class frmGoodsInfo
                                 MessageBoxButtons.OK, _
                                 MessageBoxIcon.Error)
             Catch ex As Exception
-                Dim wkStr As String = "アップロードにてエラーが発生しました。" & Chr(13) & Chr(10) & _
-                                      "アマゾンのウェブサービスにて不具合が発生している可能性があります。時間をあけてから再度アップロードを行ってください。" & Chr(13) & Chr(10) & _
+                Dim wkStr As String = "アップロードにてエラーが発生しました。" & vbCrLf & _
+                                      "アマゾンのウェブサービスにて不具合が発生している可能性があります。時間をあけてから再度アップロードを行ってください。" & vbCrLf & _
                                       "システムメッセージ【" & ex.ToString() & "】"
                 MessageBox.Show(wkStr, _
                                 "確認メッセージ", _
