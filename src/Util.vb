@@ -81,8 +81,7 @@ Public Class Util
 
             '復号化する
             msDec = New MemoryStream(encBytes)
-            Dim test As ICryptoTransform = des.CreateDecryptor()
-            decStream = New CryptoStream(msDec, test, CryptoStreamMode.Read)
+            decStream = New CryptoStream(msDec, des.CreateDecryptor(), CryptoStreamMode.Read)
             srDec = New StreamReader(decStream, Encoding.UTF8)
 
             '結果を返す
@@ -120,26 +119,20 @@ Public Class Util
     ''' byte型配列のサイズを変更する
     ''' </summary>
     Private Shared Function ResizeBytesArray(ByVal bytes As Byte(), ByVal newSize As Integer) As Byte()
-        Dim newBytes As Byte() = New [Byte](newSize - 1) {}
+        Dim newBytes As Byte() = New Byte(newSize - 1) {}
         If bytes.Length <= newSize Then
-            Dim i As Integer = 0
-            Dim loopTo As Integer = bytes.Length - 1
-            While i <= loopTo
+            For i As Integer = 0 To bytes.Length - 1
                 newBytes(i) = bytes(i)
-                i += 1
-            End While
+            Next
         Else
             Dim j As Integer = 0
-            Dim i As Integer = 0
-            Dim loopTo As Integer = bytes.Length - 1
-            While i <= loopTo
-                newBytes(j) = CType((CType(newBytes(j), UInteger) Xor CType(bytes(i), UInteger)), Byte)
+            For i As Integer = 0 To bytes.Length - 1
+                newBytes(j) = newBytes(j) Xor bytes(i)
                 j += 1
                 If j >= newBytes.Length Then
                     j = 0
                 End If
-                i += 1
-            End While
+            Next
         End If
         Return newBytes
     End Function
@@ -155,7 +148,6 @@ Public Class Util
         Dim stream As Stream
         Dim ExhibitPassword As String
         Dim AmazonID As String
-        Dim _UserPassword As String
         Dim sendString As String
         Dim ConditionType As String
 
@@ -195,11 +187,10 @@ Public Class Util
         sendBuffer = enc.GetBytes(sendString)
         AmazonID = InfoSh.AmazonID
         ExhibitPassword = InfoSh.Password
-        _UserPassword = ExhibitPassword
 
         webreq.Headers.Add("Cookie", GetCookieString)
 
-        Dim authorizationBytes As Byte() = Encoding.UTF8.GetBytes(AmazonID + ":" + _UserPassword)
+        Dim authorizationBytes As Byte() = Encoding.UTF8.GetBytes(AmazonID + ":" + ExhibitPassword)
         authorizationString = Convert.ToBase64String(authorizationBytes)
         webreq.Headers.Add("Authorization", "Basic " + authorizationString)
 
@@ -272,7 +263,7 @@ Public Class Util
 
     'WebRequestから取得する
     Private Shared Function GetCookieWebReq() As String
-        Dim GetCookieString As String
+        Dim CookieString As String
 
 
         Try
@@ -301,25 +292,25 @@ Public Class Util
             '必要な情報が取得できているか確認
             Dim cookies As CookieCollection = req.CookieContainer.GetCookies(req.RequestUri)
 
-            GetCookieString = ""
+            CookieString = ""
             For Each ck As System.Net.Cookie In cookies
                 If ck.Name = "ubid-acbjp" Then
                     ck.Name = "ubid-main"
                 End If
                 If ck.Name = "ubid-main" Or ck.Name = "session-id" Or ck.Name = "session-id-time" Then
-                    If GetCookieString = "" Then
-                        GetCookieString += ck.Name + "=" + ck.Value
+                    If CookieString = "" Then
+                        CookieString += ck.Name + "=" + ck.Value
                     Else
-                        GetCookieString = String.Concat(GetCookieString, "; ", ck.Name, "=", ck.Value)
+                        CookieString = String.Concat(CookieString, "; ", ck.Name, "=", ck.Value)
                     End If
                 End If
             Next
             res.Close()
         Catch ex As System.Exception
-            GetCookieString = Nothing
+            CookieString = Nothing
         End Try
 
-        Return GetCookieString
+        Return CookieString
     End Function
 
 
@@ -708,7 +699,6 @@ Public Class Util
         Dim PostURL As String
         Dim ExhibitPassword As String
         Dim AmazonID As String
-        Dim _UserPassword As String
         Dim reqStm As System.IO.Stream
         Dim sendString As String
         Dim authorizationString As String
@@ -716,7 +706,6 @@ Public Class Util
         'DialogBoxが表示され、アップロードできない場合　商品毎にアカウント情報を取得することが望ましい
         AmazonID = InfoSh.AmazonID
         ExhibitPassword = InfoSh.Password
-        _UserPassword = ExhibitPassword
 
 
         sendString = ""
@@ -755,7 +744,7 @@ Public Class Util
 
 
         '文字コードを指定
-        Dim authorizationBytes As Byte() = Encoding.UTF8.GetBytes(AmazonID + ":" + _UserPassword)
+        Dim authorizationBytes As Byte() = Encoding.UTF8.GetBytes(AmazonID + ":" + ExhibitPassword)
         authorizationString = Convert.ToBase64String(authorizationBytes)
 
 
