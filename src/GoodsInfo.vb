@@ -128,7 +128,7 @@ Public Class GoodsInfo
                 Dim response1 As Amazon.ECS.Model.ItemSearchResponse = service.ItemSearch(request1)
 
                 ' Uses the first ASIN of the first search index in the result map.
-                request2.ItemId.Add(CStr(response1.Items(0).SearchResultsMap.SearchIndex(0).ASIN(0)))
+                request2.ItemId.Add(response1.Items(0).SearchResultsMap.SearchIndex(0).ASIN(0))
                 request2.IdType = "ASIN"
                 request2.ResponseGroup.Add("ItemAttributes")
                 request2.ResponseGroup.Add("SalesRank")

@@ -32,7 +32,7 @@ Partial Public Class frmVersion
         Dim strURL As String
         strURL = Me.txtURL.Text
         ' The label's own text is the address opened, so it must stay a full URL.
-        System.Diagnostics.Process.Start(CStr(strURL))
+        System.Diagnostics.Process.Start(strURL)
     End Sub
 
     Public Sub setFrmInfo(ByVal _Info As frmInfo)
